@@ -16,9 +16,7 @@ Public Class FrmMenuPrincipal
                                             Try
                                                 While True
                                                     Me.Invoke(Sub()
-                                                                  ' HH is the 24-hour hour, yet tt still adds the
-                                                                  ' AM/PM marker, so 14:05 shows as "14:05 PM".
-                                                                  LblHora.Text = Now.ToString("HH:mm tt")
+                                                                  LblHora.Text = Now.ToString("hh:mm tt")
                                                                   LblFecha.Text = Now.ToString("dddd, dd-MM-yyyy").UpperCaseFirstChar
                                                               End Sub)
                                                     ' -1 means no feedback image is showing. A mark sets

@@ -49,3 +49,34 @@ Public Class UsuariosListar2Argumentos
     End Property
 
 End Class
+
+''' <summary>
+''' ClsUsuariosCrear refuses an empty Nombre, NumeroLegal or Password and an IdEmpresa of 0.
+''' </summary>
+Public Class UsuariosCrearArgumentos
+    Implements IUsuariosCrearArgumentos
+
+    Public Property NumeroLegal As String Implements IUsuariosCrearArgumentos.NumeroLegal
+    Public Property Password As String Implements IUsuariosCrearArgumentos.Password
+    Public Property Rol As Integer Implements IUsuariosCrearArgumentos.Rol
+    Public Property Nombre As String Implements IUsuariosCrearArgumentos.Nombre
+    Public Property Apellidos As String Implements IUsuariosCrearArgumentos.Apellidos
+    Public Property IdEmpresa As Integer Implements IUsuariosCrearArgumentos.IdEmpresa
+    Public Property InicioContrato As DateTime Implements IUsuariosCrearArgumentos.InicioContrato
+    Public Property FinContrato As DateTime Implements IUsuariosCrearArgumentos.FinContrato
+    Public Property MailPersonal As String Implements IUsuariosCrearArgumentos.MailPersonal
+    Public Property MailCorporativo As String Implements IUsuariosCrearArgumentos.MailCorporativo
+    Public Property MovilPersonal As String Implements IUsuariosCrearArgumentos.MovilPersonal
+    Public Property MovilCorporativo As String Implements IUsuariosCrearArgumentos.MovilCorporativo
+    Public Property IdAlternativo As String Implements IUsuariosCrearArgumentos.IdAlternativo
+End Class
+
+''' <summary>
+''' ClsUsuariosModificar refuses an Id of 0 and an empty Nombre or NumeroLegal.
+''' </summary>
+Public Class UsuariosModificarArgumentos
+    Inherits UsuariosCrearArgumentos
+    Implements IUsuariosModificarArgumentos
+
+    Public Property Id As Integer Implements IUsuariosModificarArgumentos.Id
+End Class
