@@ -27,8 +27,12 @@ Public Module Entorno
         End Get
     End Property
 
-    ''' <summary>Sets the kiosk's connections to the stand-in's local and master databases.</summary>
+    ''' <summary>
+    ''' Sets the kiosk's connections to the stand-in's local and master databases, with the upload
+    ''' switched off whatever an earlier run saved in the settings.
+    ''' </summary>
     Public Sub Preparar()
+        actualizarBdMaestra = False
         conexionLocal = CrearCadenaConexion(DataSource, "SOLNOTIA", "sa", "clave")
         conexionMaestra = CrearCadenaConexion(DataSource, "MAESTRA", "sa", "clave")
     End Sub
@@ -42,6 +46,7 @@ Public Module Entorno
         Dim dll = Path.Combine(Raiz, "stubs", "SqlServer", "bin", "Debug", "net10.0", "SqlServerStandIn.dll")
         Dim argumentos = $"""{dll}"" {puerto} ""{datos}"" SOLNOTIA=""{Path.Combine(Raiz, "src", "BaseDatos.sql")}"" MAESTRA=""{Path.Combine(Raiz, "stubs", "SqlServer", "Maestra.sql")}"""
         servidor = Process.Start(New ProcessStartInfo("dotnet", argumentos) With {.UseShellExecute = False})
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() servidor.Kill()
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() servidor.Kill()
         For intento = 1 To 100
             Try
@@ -53,6 +58,18 @@ Public Module Entorno
             End Try
         Next
         Throw New InvalidOperationException("El stand-in de SQL Server no arrancó.")
+    End Function
+
+    ''' <summary>Closes each message box the code under test shows, as a user pressing OK.</summary>
+    Public Function CerrarMensajes() As Timer
+        Dim reloj As New Timer With {.Interval = 200}
+        AddHandler reloj.Tick, Sub()
+                                   For Each mensaje In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name.Contains("MessageBox")).ToList()
+                                       mensaje.Close()
+                                   Next
+                               End Sub
+        reloj.Start()
+        Return reloj
     End Function
 
     ''' <summary>A user created through ClsUsuariosCrear, with its id.</summary>
