@@ -129,8 +129,8 @@ Namespace DPFP.Gui.Enrollment
 
         Public Sub New()
             For dedo = 1 To 10
-                Dim boton As New Button With {.Tag = dedo, .Text = $"{dedo}. {NombresDedos(dedo - 1)}", .Size = New Size(150, 60),
-                                              .Location = New Point(10 + ((dedo - 1) Mod 5) * 160, 20 + ((dedo - 1) \ 5) * 120)}
+                Dim boton As New Button With {.Tag = dedo, .Text = $"{dedo}. {NombresDedos(dedo - 1)}", .Size = New Size(120, 60),
+                                              .Location = New Point(10 + ((dedo - 1) Mod 5) * 128, 20 + ((dedo - 1) \ 5) * 120)}
                 AddHandler boton.Click, Sub(s, e) Pulsar(CInt(DirectCast(s, Button).Tag))
                 botones.Add(boton)
                 Controls.Add(boton)
