@@ -43,11 +43,14 @@ Public Module MdlVariables
     End Function
 
     ''' <summary>
-    ''' Spanish name of a finger numbered 1 to 10 as the reader numbers them.
+    ''' Spanish name of a finger numbered 1 to 10 as the reader numbers them: the left hand from the
+    ''' little finger, then the right hand from the thumb.
     ''' </summary>
     Public Function ObtenerNombreDedo(finger As Integer) As String
+        Dim nombres = {"Meñique izquierdo", "Anular izquierdo", "Medio izquierdo", "Índice izquierdo", "Pulgar izquierdo",
+                       "Pulgar derecho", "Índice derecho", "Medio derecho", "Anular derecho", "Meñique derecho"}
         If finger < 1 OrElse finger > 10 Then Return finger.ToString()
-        Return DPFP.Gui.Enrollment.EnrollmentControl.NombresDedos(finger - 1)
+        Return nombres(finger - 1)
     End Function
 
     Public Function PreguntaSimple_Msgbox(pregunta As String, titulo As String) As MsgBoxResult

@@ -104,7 +104,7 @@ Namespace DPFP.Gui.Enrollment
         Public Event OnSampleQuality(Control As Object, ReaderSerialNumber As String, Finger As Integer, CaptureFeedback As Global.DPFP.Capture.CaptureFeedback)
 
         ''' <summary>Fingers 1 to 10: the left hand from the little finger, then the right hand from the thumb.</summary>
-        Public Shared ReadOnly NombresDedos As String() = {"Meñique izquierdo", "Anular izquierdo", "Medio izquierdo", "Índice izquierdo", "Pulgar izquierdo",
+        Private Shared ReadOnly NombresDedos As String() = {"Meñique izquierdo", "Anular izquierdo", "Medio izquierdo", "Índice izquierdo", "Pulgar izquierdo",
                                                            "Pulgar derecho", "Índice derecho", "Medio derecho", "Anular derecho", "Meñique derecho"}
 
         Private ReadOnly botones As New List(Of Button)
