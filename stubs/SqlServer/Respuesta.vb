@@ -85,9 +85,12 @@ Public Class Respuesta
         Int32(1)
     End Sub
 
-    ''' <summary>A result set with its DONE (DONEINPROC inside a procedure), or a row count.</summary>
-    Public Sub Resultado(resultado As Resultado, token As Byte, masResultados As Boolean)
-        Dim estado = &H10 Or If(masResultados, &H1, 0)
+    ''' <summary>
+    ''' A result set with its DONE (DONEINPROC inside a procedure), or a row count; a final DONE
+    ''' always follows, so each is marked as having more after it.
+    ''' </summary>
+    Public Sub Resultado(resultado As Resultado, token As Byte)
+        Dim estado = &H10 Or &H1
         If resultado.Columnas Is Nothing Then
             Done(token, estado, resultado.FilasAfectadas)
             Return

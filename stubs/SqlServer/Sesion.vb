@@ -155,7 +155,7 @@ Public Class Sesion
         Try
             Dim resultados = motor.EjecutarLote(sql, New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase))
             For Each resultado In resultados
-                r.Resultado(resultado, &HFD, True)
+                r.Resultado(resultado, &HFD)
             Next
             r.Done(&HFD, 0, 0)
         Catch ex As ErrorSql
@@ -197,7 +197,7 @@ Public Class Sesion
                 resultados = motor.EjecutarProcedimiento(nombre, posicionales, nombrados)
             End If
             For Each resultado In resultados
-                r.Resultado(resultado, &HFF, True)
+                r.Resultado(resultado, &HFF)
             Next
             r.Byte1(&H79) : r.Int32(0)
             r.Done(&HFE, 0, 0)
