@@ -26,8 +26,8 @@ Public Class FrmClaveAdmin
     ''' se ejecuta la lista de permisos para el usuario</remarks>
     Private Sub ProcesarContraseña()
 
-        ' Case is ignored under the current culture, so any letter casing of the password passes.
-        If TxtContraseña.Text.Equals("chile", StringComparison.CurrentCultureIgnoreCase) Then
+        ' The password is the ClaveAdministrador setting and must match exactly, letter case included.
+        If TxtContraseña.Text.Equals(My.Settings.ClaveAdministrador, StringComparison.Ordinal) Then
             'usuario correcto, mostramos el menu
             CType(Me.Owner, FrmMenuPrincipal).AbrirMenuSecundario()
             Me.Close()

@@ -19,8 +19,9 @@ Public Class FrmUsuariosCrear
         Dim BloqueCrear As Boolean = False
 
         If txtPass.Text.Trim.Length < 1 Then
-            txtPass.Text = "Default123"
-            txtPassRepetir.Text = "Default123"
+            MessageBox.Show("Contraseña vacía. Verificar")
+            txtPass.Select()
+            Exit Sub
         End If
 
         If Not txtPass.Text = txtPassRepetir.Text Then

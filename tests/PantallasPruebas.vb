@@ -13,11 +13,14 @@ Public Class PantallasPruebas
             principal.Show()
             Dim clave As New FrmClaveAdmin(principal)
             clave.Show()
-            clave.TxtContraseña.Text = "otra"
             Using CerrarMensajes()
+                clave.TxtContraseña.Text = "otra"
                 clave.BtnIniciarSesion.PerformClick()
+                Assert.False(Abierto("FrmMenuSecundario"))
+                clave.TxtContraseña.Text = "CHILE"
+                clave.BtnIniciarSesion.PerformClick()
+                Assert.False(Abierto("FrmMenuSecundario"))
             End Using
-            Assert.False(Abierto("FrmMenuSecundario"))
             clave.TxtContraseña.Text = "chile"
             clave.BtnIniciarSesion.PerformClick()
             Assert.True(Abierto("FrmMenuSecundario"))

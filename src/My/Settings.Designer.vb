@@ -124,6 +124,13 @@ Partial Friend NotInheritable Class MySettings
             Me("ActualizarMaestra") = value
         End Set
     End Property
+
+    <ApplicationScopedSetting(), DebuggerNonUserCode(), DefaultSettingValue("chile")>
+    Public ReadOnly Property ClaveAdministrador() As String
+        Get
+            Return CType(Me("ClaveAdministrador"), String)
+        End Get
+    End Property
 End Class
 
 <HideModuleName(), DebuggerNonUserCode()>
