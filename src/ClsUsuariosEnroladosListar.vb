@@ -37,7 +37,7 @@ Public Class ClsUsuariosEnroladosListar
                     Dim objUsuarioEnrolado As New DeviceUserData
                     objUsuarioEnrolado.IdUser = objRegistro.Item("idUsuario")
                     objUsuarioEnrolado.EnrolledFingersMask = objRegistro.Item("mascara")
-                    objUsuarioEnrolado.FalseAcceptRate = CInt(CBool(objRegistro.Item("tasaAceptacion")))
+                    objUsuarioEnrolado.FalseAcceptRate = CInt(objRegistro.Item("tasaAceptacion"))
                     objUsuarioEnrolado.IsFeatureSetMatched = objRegistro.Item("esEquivalente")
                     objUsuarioEnrolado.IsEventHandlerSucceeds = objRegistro.Item("esExitoso")
                     objUsuarioEnrolado.Templates(CInt(objRegistro.Item("dedo")) - 1) = objHuella

@@ -22,11 +22,13 @@ Public Class ClsUsuariosEnrolar
         Try
             Dim parametros As List(Of SqlParameter)
             Dim wasEliminado As Boolean
+            Dim mensajeError As String = ""
 
             parametros = New List(Of SqlParameter)
             parametros.Add(New SqlParameter("@idUsuario", CInt(modelo.IdUser)))
             ' Deleting first stops slots left empty in modelo from keeping old templates.
-            wasEliminado = Me.conexion.EjecutarProcedimiento("sp_UsuariosEnrolarEliminar", parametros)
+            wasEliminado = Me.conexion.EjecutarProcedimiento("sp_UsuariosEnrolarEliminar", parametros, mensajeError)
+            If Not wasEliminado Then Throw New Exception(mensajeError)
 
             ' Slot i is stored as dedo i + 1. For example, Templates(3) is saved as dedo 4, the
             ' numbering Listar reads back.
@@ -47,12 +49,12 @@ Public Class ClsUsuariosEnrolar
                 parametros.Add(New SqlParameter("@esEquivalente", modelo.IsFeatureSetMatched))
                 parametros.Add(New SqlParameter("@esExitoso", modelo.IsEventHandlerSucceeds))
 
-                Me.conexion.EjecutarProcedimiento("sp_UsuariosEnrolar", parametros)
+                If Not Me.conexion.EjecutarProcedimiento("sp_UsuariosEnrolar", parametros, mensajeError) Then Throw New Exception(mensajeError)
             Next
 
             resultado = True
         Catch ex As Exception
-            Console.WriteLine()
+            Console.WriteLine(ex.Message)
         End Try
 
         Return resultado
