@@ -22,12 +22,14 @@ Public Class FrmMenuPrincipal
                                                     ' -1 means no feedback image is showing. A mark sets
                                                     ' it to 0, and the ticks then count 1, 2, 3, so the
                                                     ' plain image comes back about three seconds later.
+                                                    ' A mark made meanwhile on the UI thread sets 0
+                                                    ' again, so the count is only ended where it has
+                                                    ' not changed, and the image only while it stays -1.
                                                     If contadorImagen >= 0 Then
-                                                        contadorImagen += 1
-                                                        If contadorImagen >= 3 Then
-                                                            contadorImagen = -1
+                                                        Dim contado As Integer = Interlocked.Increment(contadorImagen)
+                                                        If contado >= 3 AndAlso Interlocked.CompareExchange(contadorImagen, -1, contado) = contado Then
                                                             Me.Invoke(Sub()
-                                                                          If Not IsNothing(PBImagen) Then
+                                                                          If contadorImagen = -1 AndAlso Not IsNothing(PBImagen) Then
                                                                               PBImagen.Image = My.Resources.huella
                                                                           End If
                                                                       End Sub)
@@ -192,7 +194,7 @@ Public Class FrmMenuPrincipal
         Try
             Dim conexionBd = New Conexion(conexionLocal, "")
             Dim crudCrear = New ClsRegistrosCrear(conexionBd)
-            crudCrear.Crear(New RegistrosCrearArgumentos With {.IdUsuario = idUser, .Autenticacion = tipoAutenticacion, .TipoMovimiento = tipoMovimiento, .Export = False, .FechaExport = Nothing, .FechaRegistro = DateTime.Now})
+            If Not crudCrear.Crear(New RegistrosCrearArgumentos With {.IdUsuario = idUser, .Autenticacion = tipoAutenticacion, .TipoMovimiento = tipoMovimiento, .Export = False, .FechaExport = Nothing, .FechaRegistro = DateTime.Now}) Then Throw New Exception("sp_RegistrosCrear no guardó el registro.")
         Catch ex As Exception
             MessageBox.Show("Error al realizar el registro. Por favor, comunique al admininstrador.")
         End Try

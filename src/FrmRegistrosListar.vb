@@ -20,6 +20,7 @@ Public Class FrmRegistrosListar
             Dim argumentos As New RegistrosListarArgumentos
             argumentos.filtroUniversal = TxtBuscar.Text
             DT = OBJ.Listar(argumentos)
+            conx.Dispose()
 
             DgvRegistros.DataSource = DT
         Catch ex As Exception

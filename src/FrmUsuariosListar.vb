@@ -51,6 +51,7 @@ Public Class FrmUsuariosListar
             Dim argumentos As New UsuariosListar2Argumentos
             argumentos.FiltroUniversal = TxtBuscar.Text
             datos = objUsuariosListar.Listar(argumentos)
+            objConexion.Dispose()
             DgvFichas.DataSource = datos
         Catch ex As Exception
             ' Errors only go to the console, and the grid keeps its previous rows.

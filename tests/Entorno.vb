@@ -60,11 +60,15 @@ Public Module Entorno
         Throw New InvalidOperationException("El stand-in de SQL Server no arrancó.")
     End Function
 
+    ''' <summary>How many message boxes CerrarMensajes has closed.</summary>
+    Public MensajesCerrados As Integer
+
     ''' <summary>Closes each message box the code under test shows, as a user pressing OK.</summary>
     Public Function CerrarMensajes() As Timer
         Dim reloj As New Timer With {.Interval = 200}
         AddHandler reloj.Tick, Sub()
                                    For Each mensaje In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name.Contains("MessageBox")).ToList()
+                                       MensajesCerrados += 1
                                        mensaje.Close()
                                    Next
                                End Sub

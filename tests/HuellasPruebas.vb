@@ -11,7 +11,7 @@ Public Class HuellasPruebas
 
     ''' <summary>Enrols one finger of the user through ClsUsuariosEnrolar.</summary>
     Private Shared Sub Enrolar(id As Integer, dedo As Integer, muestra As Byte())
-        Dim datos As New DeviceUserData With {.IdUser = id, .EnrolledFingersMask = 1 << (dedo - 1)}
+        Dim datos As New DeviceUserData With {.IdUser = id, .EnrolledFingersMask = 1 << (dedo - 1), .FalseAcceptRate = 5}
         datos.Templates(dedo - 1) = New DPFP.Template(muestra)
         Assert.True(New ClsUsuariosEnrolar(New Conexion(conexionLocal, "")).Enrolar(datos))
     End Sub
@@ -24,6 +24,7 @@ Public Class HuellasPruebas
         Dim datos = EnrollUsersData.Single(Function(u) u.IdUser = id)
         Assert.Equal(Muestra("huella J1"), datos.Templates(2).Bytes)
         Assert.Equal(4, datos.EnrolledFingersMask)
+        Assert.Equal(5, datos.FalseAcceptRate)
     End Sub
 
     <Fact>
@@ -54,6 +55,17 @@ Public Class HuellasPruebas
             frm.OnComplete(frm.VerificationControl, New DPFP.FeatureSet(Muestra("desconocida")), estado)
             Assert.Equal(DPFP.Gui.EventHandlerStatus.Failure, estado)
             Assert.Equal(2, registros())
+
+            ' With the database down, the mark that is not saved shows the error message.
+            frm.BtnEntrada.PerformClick()
+            conexionLocal = CrearCadenaConexion("127.0.0.1,1", "SOLNOTIA", "sa", "clave") & ";Connect Timeout=2"
+            MensajesCerrados = 0
+            Using CerrarMensajes()
+                frm.OnComplete(frm.VerificationControl, New DPFP.FeatureSet(Muestra("huella J2")), estado)
+            End Using
+            Preparar()
+            Assert.Equal(1, MensajesCerrados)
+            Assert.Equal(2, registros())
             frm.Close()
         End Using
     End Sub
@@ -78,6 +90,10 @@ Public Class HuellasPruebas
         Assert.Equal(Muestra("huella J10"), datos.Templates(1).Bytes)
         Assert.Equal(2, datos.EnrolledFingersMask)
         Assert.Equal(1, datos.Templates.Where(Function(t) t IsNot Nothing).Count())
+
+        ' With the database down, saving reports failure.
+        Dim sinBase = CrearCadenaConexion("127.0.0.1,1", "SOLNOTIA", "sa", "clave") & ";Connect Timeout=2"
+        Assert.False(New ClsUsuariosEnrolar(New Conexion(sinBase, "")).Enrolar(datos))
     End Sub
 
     <Fact>

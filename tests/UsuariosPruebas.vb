@@ -31,6 +31,19 @@ Public Class UsuariosPruebas
             .InicioContrato = Date.Today, .FinContrato = Date.Today}, mensaje)
         Assert.False(repetido)
         Assert.Contains("ya está registrado", mensaje)
+
+        Using listar As New FrmUsuariosListar(), crear As New FrmUsuariosCrear(listar)
+            listar.Show()
+            crear.Show()
+            crear.TxtNumLegal.Text = "J7-2"
+            crear.TxtNombres.Text = "SIN CLAVE"
+            crear.txtFicha.Text = "8"
+            Using CerrarMensajes()
+                crear.BtnGuardar.PerformClick()
+            End Using
+            listar.Close()
+        End Using
+        Assert.Empty(ListarUsuarios("J7-2"))
     End Sub
 
     <Fact>
