@@ -5,6 +5,9 @@ Public Class HuellasPruebas
         Preparar()
     End Sub
 
+    ''' <summary>A local connection to a port where no database listens.</summary>
+    Private Shared ReadOnly SinBase As String = CrearCadenaConexion("127.0.0.1,1", "SOLNOTIA", "sa", "clave") & ";Connect Timeout=2"
+
     Private Shared Function Muestra(texto As String) As Byte()
         Return Encoding.UTF8.GetBytes(texto)
     End Function
@@ -58,7 +61,7 @@ Public Class HuellasPruebas
 
             ' With the database down, the mark that is not saved shows the error message.
             frm.BtnEntrada.PerformClick()
-            conexionLocal = CrearCadenaConexion("127.0.0.1,1", "SOLNOTIA", "sa", "clave") & ";Connect Timeout=2"
+            conexionLocal = SinBase
             MensajesCerrados = 0
             Using CerrarMensajes()
                 frm.OnComplete(frm.VerificationControl, New DPFP.FeatureSet(Muestra("huella J2")), estado)
@@ -92,8 +95,7 @@ Public Class HuellasPruebas
         Assert.Equal(1, datos.Templates.Where(Function(t) t IsNot Nothing).Count())
 
         ' With the database down, saving reports failure.
-        Dim sinBase = CrearCadenaConexion("127.0.0.1,1", "SOLNOTIA", "sa", "clave") & ";Connect Timeout=2"
-        Assert.False(New ClsUsuariosEnrolar(New Conexion(sinBase, "")).Enrolar(datos))
+        Assert.False(New ClsUsuariosEnrolar(New Conexion(SinBase, "")).Enrolar(datos))
     End Sub
 
     <Fact>
