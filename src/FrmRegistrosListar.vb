@@ -18,7 +18,7 @@ Public Class FrmRegistrosListar
             Dim DT As New DataTable
 
             Dim argumentos As New RegistrosListarArgumentos
-            argumentos.filtroUniversal = TxtBuscar.Text
+            argumentos.FiltroUniversal = TxtBuscar.Text
             DT = OBJ.Listar(argumentos)
             conx.Dispose()
 

@@ -12,7 +12,7 @@ Public Interface IRegistrosCrear
 End Interface
 
 Public Interface IRegistrosListarArgumentos
-    Property filtroUniversal As String
+    Property FiltroUniversal As String
 End Interface
 
 Public Interface IRegistrosListar

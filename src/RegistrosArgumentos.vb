@@ -21,7 +21,7 @@ Public Class RegistrosListarArgumentos
     ''' Holds either an empty string or the input wrapped for LIKE, for example "ana" is stored as
     ''' "%ana%". Null or whitespace-only input is stored as empty.
     ''' </summary>
-    Public Property filtroUniversal As String Implements IRegistrosListarArgumentos.filtroUniversal
+    Public Property FiltroUniversal As String Implements IRegistrosListarArgumentos.FiltroUniversal
         Get
             If IsNothing(_FiltroUniversal) Then
                 _FiltroUniversal = ""

@@ -34,7 +34,7 @@ Public Class HuellasPruebas
     Public Sub J2_MarcarConHuella_GuardaElRegistroYRechazaElRepetido()
         Dim id = CrearUsuario("J2-1", "GABRIELA")
         Enrolar(id, 7, Muestra("huella J2"))
-        Dim registros = Function() New ClsRegistrosListar(New Conexion(conexionLocal, "")).Listar(New RegistrosListarArgumentos With {.filtroUniversal = "J2-1"}).Rows.Count
+        Dim registros = Function() New ClsRegistrosListar(New Conexion(conexionLocal, "")).Listar(New RegistrosListarArgumentos With {.FiltroUniversal = "J2-1"}).Rows.Count
         Using frm As New FrmMenuPrincipal()
             frm.Show()
             Dim estado = DPFP.Gui.EventHandlerStatus.Success

@@ -12,7 +12,7 @@ Public Class RegistrosPruebas
     End Sub
 
     Private Shared Function Listar(filtro As String) As List(Of DataRow)
-        Return New ClsRegistrosListar(New Conexion(conexionLocal, "")).Listar(New RegistrosListarArgumentos With {.filtroUniversal = filtro}).Rows.Cast(Of DataRow)().ToList()
+        Return New ClsRegistrosListar(New Conexion(conexionLocal, "")).Listar(New RegistrosListarArgumentos With {.FiltroUniversal = filtro}).Rows.Cast(Of DataRow)().ToList()
     End Function
 
     <Fact>

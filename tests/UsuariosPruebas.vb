@@ -116,9 +116,9 @@ Public Class UsuariosPruebas
 
     <Fact>
     Public Sub FiltrosUniversales_VacioQuedaVacioYTextoSeEnvuelveParaLike()
-        Assert.Equal("", New RegistrosListarArgumentos With {.filtroUniversal = "   "}.filtroUniversal)
+        Assert.Equal("", New RegistrosListarArgumentos With {.FiltroUniversal = "   "}.FiltroUniversal)
         Assert.Equal("", New UsuariosListar2Argumentos With {.FiltroUniversal = Nothing}.FiltroUniversal)
-        Assert.Equal("%ana%", New RegistrosListarArgumentos With {.filtroUniversal = "ana"}.filtroUniversal)
+        Assert.Equal("%ana%", New RegistrosListarArgumentos With {.FiltroUniversal = "ana"}.FiltroUniversal)
         Assert.Equal("%ana%", New UsuariosListar2Argumentos With {.FiltroUniversal = "ana"}.FiltroUniversal)
     End Sub
 

@@ -16,13 +16,13 @@ Public Class ClsRegistrosListar
             Dim parametros As List(Of SqlClient.SqlParameter)
 
             ' A missing argument object or null filter is replaced by an empty filter.
-            If IsNothing(filtros) OrElse IsNothing(filtros.filtroUniversal) Then
+            If IsNothing(filtros) OrElse IsNothing(filtros.FiltroUniversal) Then
                 filtros = New RegistrosListarArgumentos
             End If
 
             parametros = New List(Of SqlClient.SqlParameter) From
                 {
-                    New SqlClient.SqlParameter("@filtro", filtros.filtroUniversal.Trim())
+                    New SqlClient.SqlParameter("@filtro", filtros.FiltroUniversal.Trim())
                 }
 
             dtResultado = conexion.ObtenerDataTable("sp_RegistrosLeer @filtro", parametros)
