@@ -11,7 +11,7 @@ Public Class FrmIngClaveAlternativa
 
     End Sub
 
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TxtRepiteClave.TextChanged
+    Private Sub TxtRepiteClave_TextChanged(sender As Object, e As EventArgs) Handles TxtRepiteClave.TextChanged
 
     End Sub
 

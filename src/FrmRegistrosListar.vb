@@ -32,7 +32,7 @@ Public Class FrmRegistrosListar
 
     End Sub
 
-    Private Sub FrmRegistroListar_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmRegistrosListar_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Keeps only the designer columns, which bind through DataPropertyName; otherwise every
         ' DataTable column would also appear.
@@ -42,7 +42,7 @@ Public Class FrmRegistrosListar
 
     End Sub
 
-    Private Sub _KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtBuscar.KeyPress
+    Private Sub TxtBuscar_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtBuscar.KeyPress
 
         If e.KeyChar = Chr(Keys.Enter) Then
             Filtrar()

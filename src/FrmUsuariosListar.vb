@@ -73,7 +73,7 @@ Public Class FrmUsuariosListar
 
 #Region "Controles"
 
-    Private Sub _KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TxtBuscar.KeyPress
+    Private Sub TxtBuscar_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TxtBuscar.KeyPress
         If e.KeyChar = ControlChars.Cr Then
             Filtrar()
             ' This keeps the Enter character from reaching the text box.

@@ -11,7 +11,7 @@ Public Class FrmUsuariosModificar
     End Sub
 
     Private Sub FrmUsuariosModificar_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        cargaDatosUsurio(idUsuario)
+        cargaDatosUsuario(idUsuario)
         TxtNumLegal.Select()
     End Sub
 
@@ -75,7 +75,7 @@ Public Class FrmUsuariosModificar
         End If
     End Sub
 
-    Private Sub cargaDatosUsurio(idUsuario As String)
+    Private Sub cargaDatosUsuario(idUsuario As String)
         Dim dt As New DataTable
         Dim con2 As SqlConnection
         Dim da As SqlDataAdapter
