@@ -13,16 +13,16 @@ Public Class FrmRegistrosListar
 
             filtrarOcupado = True
 
-            Dim conx As New Conexion(conexionLocal, "")
-            Dim OBJ As New ClsRegistrosListar(conx)
-            Dim DT As New DataTable
+            Dim objConexion As New Conexion(conexionLocal, "")
+            Dim objRegistrosListar As New ClsRegistrosListar(objConexion)
+            Dim datos As New DataTable
 
             Dim argumentos As New RegistrosListarArgumentos
             argumentos.FiltroUniversal = TxtBuscar.Text
-            DT = OBJ.Listar(argumentos)
-            conx.Dispose()
+            datos = objRegistrosListar.Listar(argumentos)
+            objConexion.Dispose()
 
-            DgvRegistros.DataSource = DT
+            DgvRegistros.DataSource = datos
         Catch ex As Exception
             ' On failure the grid keeps its previous rows.
             Console.WriteLine(ex.Message)

@@ -14,9 +14,9 @@ Public Class FrmUsuariosCrear
 
     Private Sub BtnGuardar_Click(sender As System.Object, e As System.EventArgs) Handles BtnGuardar.Click
         Dim conexion As New Conexion(conexionLocal, "")
-        Dim ClsUsuariosCrear As New ClsUsuariosCrear(conexion)
+        Dim objUsuariosCrear As New ClsUsuariosCrear(conexion)
         Dim Errores As String = ""
-        Dim BloqueCrear As Boolean = False
+        Dim resultadoCrear As Boolean = False
 
         If txtPass.Text.Trim.Length < 1 Then
             MessageBox.Show("Contraseña vacía. Verificar")
@@ -52,14 +52,14 @@ Public Class FrmUsuariosCrear
             Argumentos.MovilPersonal = TxtFonoPers.Text
             Argumentos.MovilCorporativo = TxtFonoCorp.Text
             Argumentos.IdAlternativo = txtFicha.Text
-            BloqueCrear = ClsUsuariosCrear.Crear(Argumentos, Errores)
+            resultadoCrear = objUsuariosCrear.Crear(Argumentos, Errores)
 
         Catch caughtEx As Exception
             Errores = Errores & vbNewLine & caughtEx.Message
         Finally
             conexion.Dispose()
         End Try
-        If BloqueCrear Then
+        If resultadoCrear Then
             MessageBox.Show("Usuario creado correctamente.")
             DirectCast(Me.Owner, FrmUsuariosListar).Filtrar()
             Me.Close()

@@ -144,7 +144,7 @@ Public Class FrmUsuariosListar
 #Region "CRUD"
 
     Private Sub Desenrolar(ByVal idUsuario As String, ByVal nombreUsuario As String)
-        Dim activar As String = ""
+        Dim respuesta As MsgBoxResult
         Dim strConexion As String = MdlVariables.conexionLocal
         Dim objConexion As New Conexion(strConexion, "")
         Dim objUsuariosDesenrolar As New ClsUsuariosDesenrolar(objConexion)
@@ -155,11 +155,11 @@ Public Class FrmUsuariosListar
             Dim argumentos As New UsuariosDesenrolarArgumentos
             argumentos.IdUsuario = CInt(idUsuario)
 
-            activar = CStr(MdlVariables.PreguntaSimple_Msgbox(String.Format("¿Está seguro que desea desenrolar al usuario '{0}'?", nombreUsuario), "Confirmación"))
+            respuesta = MdlVariables.PreguntaSimple_Msgbox(String.Format("¿Está seguro que desea desenrolar al usuario '{0}'?", nombreUsuario), "Confirmación")
 
             ' Any answer but Yes returns here. The Finally block still disposes the connection on
             ' that Return.
-            If CDbl(activar) = MsgBoxResult.Yes Then
+            If respuesta = MsgBoxResult.Yes Then
                 resultadoDesenrolar = objUsuariosDesenrolar.Desenrolar(argumentos, strErrores)
             Else
                 Return
@@ -181,21 +181,21 @@ Public Class FrmUsuariosListar
     End Sub
 
     Private Sub Eliminar(ByVal idUsuario As String, ByVal nombreUsuario As String)
-        Dim eliminar As String = ""
+        Dim respuesta As MsgBoxResult
         Dim strConexion As String = MdlVariables.conexionLocal
         Dim objConexion As New Conexion(strConexion, "")
         Dim objUsuariosEliminar As New ClsUsuariosEliminar(objConexion)
         Dim strErrores As String = ""
-        Dim resultadoActivar As Boolean = False
+        Dim resultadoEliminar As Boolean = False
 
         Try
             Dim argumentos As New UsuariosEliminarArgumentos
             argumentos.Id = CInt(idUsuario)
 
-            eliminar = CStr(MdlVariables.PreguntaSimple_Msgbox(String.Format("¿Está seguro que desea eliminar el usuario '{0}'?", nombreUsuario), "Confirmación"))
+            respuesta = MdlVariables.PreguntaSimple_Msgbox(String.Format("¿Está seguro que desea eliminar el usuario '{0}'?", nombreUsuario), "Confirmación")
 
-            If CDbl(eliminar) = MsgBoxResult.Yes Then
-                resultadoActivar = objUsuariosEliminar.Eliminar(argumentos, strErrores)
+            If respuesta = MsgBoxResult.Yes Then
+                resultadoEliminar = objUsuariosEliminar.Eliminar(argumentos, strErrores)
             Else
                 Return
             End If
@@ -205,7 +205,7 @@ Public Class FrmUsuariosListar
             objConexion.Dispose()
         End Try
 
-        If resultadoActivar Then
+        If resultadoEliminar Then
             MessageBox.Show("Usuario eliminado correctamente.")
             Filtrar()
         Else

@@ -17,9 +17,9 @@ Public Class FrmUsuariosModificar
 
     Private Sub BtnGuardar_Click(sender As System.Object, e As System.EventArgs) Handles BtnGuardar.Click
         Dim cn As New Conexion(conexionLocal, "")
-        Dim CNUser As New ClsUsuariosModificar(cn)
-        Dim querys As String = ""
-        Dim resultadoTransFerencia As Boolean = False
+        Dim objUsuariosModificar As New ClsUsuariosModificar(cn)
+        Dim errores As String = ""
+        Dim resultadoModificar As Boolean = False
 
         If txtPass.Text <> txtPassRepetir.Text Then
             MessageBox.Show("Contraseñas no coinciden. Verificar")
@@ -47,19 +47,19 @@ Public Class FrmUsuariosModificar
                 argumentos.MovilCorporativo = TxtFonoCorp.Text
                 argumentos.IdAlternativo = txtFicha.Text
 
-                resultadoTransFerencia = CNUser.Modificar(argumentos, querys)
+                resultadoModificar = objUsuariosModificar.Modificar(argumentos, errores)
             Catch ex As Exception
-                querys &= vbCrLf & ex.Message
+                errores &= vbCrLf & ex.Message
             Finally
                 cn.Dispose()
             End Try
 
-            If resultadoTransFerencia Then
+            If resultadoModificar Then
                 MessageBox.Show("Usuario Modificado correctamente.")
                 CType(Owner, FrmUsuariosListar).Filtrar()
                 Me.Close()
             Else
-                MsgBox(querys)
+                MsgBox(errores)
                 TxtNumLegal.Focus()
                 TxtNumLegal.SelectAll()
             End If
@@ -77,16 +77,16 @@ Public Class FrmUsuariosModificar
 
     Private Sub cargaDatosUsuario(idUsuario As String)
         Dim dt As New DataTable
-        Dim con2 As SqlConnection
+        Dim con As SqlConnection
         Dim da As SqlDataAdapter
         Dim sqlText As String
-        con2 = New SqlConnection(conexionLocal)
+        con = New SqlConnection(conexionLocal)
 
         Try
-            con2.Open()
+            con.Open()
             sqlText = " SELECT * FROM usuarios "
             sqlText &= " WHERE id =  " & CInt(idUsuario)
-            da = New SqlDataAdapter(sqlText, con2)
+            da = New SqlDataAdapter(sqlText, con)
             da.Fill(dt)
             If dt.Rows.Count > 0 Then
 
@@ -107,14 +107,14 @@ Public Class FrmUsuariosModificar
                 txtPassRepetir.Text = dt.Rows(0).Item("pass").ToString
             End If
 
-            con2.Close()
+            con.Close()
 
         Catch ex As Exception
             MsgBox(ex.Message)
-            con2.Close()
+            con.Close()
 
         Finally
-            con2.Close()
+            con.Close()
 
         End Try
 
