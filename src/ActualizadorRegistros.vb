@@ -12,10 +12,10 @@ Public Class ActualizadorRegistros
         ' SQL errors wait 10 seconds and retry with no limit. Any other error, including a null
         ' scalar failing ToString, ends the loop with False.
         While Not salir
-            Using sqlCon2 = New SqlConnection(MdlVariables.conexionMaestra)
+            Using sqlCon = New SqlConnection(MdlVariables.conexionMaestra)
                 Try
-                    sqlCon2.Open()
-                    Dim cmd As New SqlCommand(procedimiento, sqlCon2)
+                    sqlCon.Open()
+                    Dim cmd As New SqlCommand(procedimiento, sqlCon)
                     cmd.CommandType = CommandType.Text
                     cmd.Parameters.Add(New SqlParameter("@tipo_sii", ""))
                     Dim exito = cmd.ExecuteScalar

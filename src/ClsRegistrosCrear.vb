@@ -11,7 +11,6 @@ Public Class ClsRegistrosCrear
     ''' </summary>
     Public Function Crear(data As IRegistrosCrearArgumentos) As Boolean Implements IRegistrosCrear.Crear
         Dim resultado As Boolean = False
-        Dim mensajeErro As String = ""
         Try
             Dim parametros As List(Of SqlClient.SqlParameter)
             ' fechaExport stays null until the record is marked exported.

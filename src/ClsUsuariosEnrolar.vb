@@ -25,7 +25,7 @@ Public Class ClsUsuariosEnrolar
             Dim mensajeError As String = ""
 
             parametros = New List(Of SqlParameter)
-            parametros.Add(New SqlParameter("@idUsuario", CInt(modelo.IdUser)))
+            parametros.Add(New SqlParameter("@idUsuario", modelo.IdUser))
             ' Deleting first stops slots left empty in modelo from keeping old templates.
             wasEliminado = Me.conexion.EjecutarProcedimiento("sp_UsuariosEnrolarEliminar", parametros, mensajeError)
             If Not wasEliminado Then Throw New Exception(mensajeError)
@@ -33,16 +33,16 @@ Public Class ClsUsuariosEnrolar
             ' Slot i is stored as dedo i + 1. For example, Templates(3) is saved as dedo 4, the
             ' numbering Listar reads back.
             For i As Int16 = 0 To 9
-                If IsNothing(modelo.Templates(CInt(i))) Then
+                If IsNothing(modelo.Templates(i)) Then
                     Continue For
                 End If
 
                 parametros = New List(Of SqlParameter)
-                parametros.Add(New SqlParameter("@idUsuario", CInt(modelo.IdUser)))
+                parametros.Add(New SqlParameter("@idUsuario", modelo.IdUser))
                 parametros.Add(New SqlParameter("@fechaEnrolamiento", DateTime.Now))
-                parametros.Add(New SqlParameter("@dedo", CType(i + 1, Integer)))
+                parametros.Add(New SqlParameter("@dedo", i + 1))
                 ' These bytes are what Listar rebuilds with New DPFP.Template.
-                parametros.Add(New SqlParameter("@huella", CType(modelo.Templates(CInt(i)), DPFP.Data).Bytes))
+                parametros.Add(New SqlParameter("@huella", modelo.Templates(i).Bytes))
                 parametros.Add(New SqlParameter("@activo", True))
                 parametros.Add(New SqlParameter("@mascara", modelo.EnrolledFingersMask))
                 parametros.Add(New SqlParameter("@tasaAceptacion", modelo.FalseAcceptRate))

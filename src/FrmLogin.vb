@@ -17,8 +17,7 @@ Public Class FrmLogin
     ''' </summary>
     Public Overloads Function ShowDialog() As CredencialesBasicasModelo
         MyBase.ShowDialog()
-        Dim cb As New CredencialesBasicasModelo With {.Usuario = Me.TxtUsuario.Text, .Password = Me.TxtContraseña.Text}
-        Return cb
+        Return New CredencialesBasicasModelo With {.Usuario = Me.TxtUsuario.Text, .Password = Me.TxtContraseña.Text}
     End Function
 
     Private Sub BtnNuevo_Click(sender As Object, e As EventArgs) Handles BtnNuevo.Click
@@ -28,7 +27,7 @@ Public Class FrmLogin
     Private Sub KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtContraseña.KeyPress, TxtUsuario.KeyPress
         ' Enter, typed or from the keypad, becomes Tab so focus follows TabIndex from user to
         ' password to the login button; Handled stops the Enter character.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
             e.Handled = True
         Else

@@ -361,6 +361,5 @@ Public Class FrmMenuPrincipal
     End Sub
 
     Private Sub FrmMenuPrincipal_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
-        Dim temp = True
     End Sub
 End Class

@@ -84,7 +84,7 @@ Public Class FrmUsuariosCrear
                                                                                                             txtPassRepetir.KeyPress, _
                                                                                                             txtFicha.KeyPress, _
                                                                                                             DtpFecFin.KeyPress
-        If e.KeyChar = Chr(13) Then 'Si presionan ENTER
+        If e.KeyChar = ControlChars.Cr Then 'Si presionan ENTER
             SendKeys.Send("{TAB}")
             e.Handled = True
 

@@ -44,8 +44,7 @@ Public Class FrmUsuariosListar
         End If
         Try
             filtrarOcupado = True
-            Dim strConexion As String = MdlVariables.conexionLocal
-            Dim objConexion As New Conexion(strConexion, "")
+                Dim objConexion As New Conexion(MdlVariables.conexionLocal, "")
             Dim objUsuariosListar As New ClsUsuariosListar(objConexion)
             Dim datos As New DataTable
             Dim argumentos As New UsuariosListar2Argumentos
@@ -145,8 +144,7 @@ Public Class FrmUsuariosListar
 
     Private Sub Desenrolar(ByVal idUsuario As String, ByVal nombreUsuario As String)
         Dim respuesta As MsgBoxResult
-        Dim strConexion As String = MdlVariables.conexionLocal
-        Dim objConexion As New Conexion(strConexion, "")
+        Dim objConexion As New Conexion(MdlVariables.conexionLocal, "")
         Dim objUsuariosDesenrolar As New ClsUsuariosDesenrolar(objConexion)
         Dim strErrores As String = ""
         Dim resultadoDesenrolar As Boolean = False
@@ -182,8 +180,7 @@ Public Class FrmUsuariosListar
 
     Private Sub Eliminar(ByVal idUsuario As String, ByVal nombreUsuario As String)
         Dim respuesta As MsgBoxResult
-        Dim strConexion As String = MdlVariables.conexionLocal
-        Dim objConexion As New Conexion(strConexion, "")
+        Dim objConexion As New Conexion(MdlVariables.conexionLocal, "")
         Dim objUsuariosEliminar As New ClsUsuariosEliminar(objConexion)
         Dim strErrores As String = ""
         Dim resultadoEliminar As Boolean = False

@@ -67,7 +67,7 @@ Public Class FrmUsuariosModificar
     End Sub
 
     Private Sub KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TxtNumLegal.KeyPress, TxtNombres.KeyPress, TxtMailPers.KeyPress, TxtFonoPers.KeyPress, TxtApellidos.KeyPress, TxtMailCorp.KeyPress, TxtFonoCorp.KeyPress, DtpFecIni.KeyPress, DtpFecFin.KeyPress, txtPass.KeyPress, txtPassRepetir.KeyPress, txtFicha.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
             e.Handled = True
         Else
