@@ -20,7 +20,7 @@ Public Class HuellasPruebas
     End Sub
 
     <Fact>
-    Public Sub J1_Inicio_CargaLasHuellasDeLosUsuariosEnrolados()
+    Public Sub Inicio_CargaLasHuellasDeLosUsuariosEnrolados()
         Dim id = CrearUsuario("J1-1", "FABIAN")
         Enrolar(id, 3, Muestra("huella J1"))
         UpdateEnrollUsersData()
@@ -31,7 +31,7 @@ Public Class HuellasPruebas
     End Sub
 
     <Fact>
-    Public Sub J2_MarcarConHuella_GuardaElRegistroYRechazaElRepetido()
+    Public Sub MarcarConHuella_GuardaElRegistroYRechazaElRepetido()
         Dim id = CrearUsuario("J2-1", "GABRIELA")
         Enrolar(id, 7, Muestra("huella J2"))
         Dim registros = Function() New ClsRegistrosListar(New Conexion(conexionLocal, "")).Listar(New RegistrosListarArgumentos With {.FiltroUniversal = "J2-1"}).Rows.Count
@@ -74,7 +74,7 @@ Public Class HuellasPruebas
     End Sub
 
     <Fact>
-    Public Sub J10_EnrolarEnElFormulario_GuardaLaHuellaYElQuioscoLaRecarga()
+    Public Sub EnrolarEnElFormulario_GuardaLaHuellaYElQuioscoLaRecarga()
         Dim id = CrearUsuario("J10-1", "HUGO")
         Using listar As New FrmUsuariosListar()
             listar.Show()
@@ -99,7 +99,7 @@ Public Class HuellasPruebas
     End Sub
 
     <Fact>
-    Public Sub J11_Desenrolar_QuitaTodasLasHuellas()
+    Public Sub Desenrolar_QuitaTodasLasHuellas()
         Dim id = CrearUsuario("J11-1", "INES")
         Enrolar(id, 1, Muestra("huella J11"))
         Dim mensaje = ""

@@ -8,7 +8,7 @@ Public Class PantallasPruebas
     End Function
 
     <Fact>
-    Public Sub J4_ClaveAdmin_LaCorrectaAbreElMenuSecundarioYLaIncorrectaNo()
+    Public Sub ClaveAdmin_LaCorrectaAbreElMenuSecundarioYLaIncorrectaNo()
         Using principal As New FrmMenuPrincipal()
             principal.Show()
             Dim clave As New FrmClaveAdmin(principal)
@@ -31,7 +31,7 @@ Public Class PantallasPruebas
     End Sub
 
     <Fact>
-    Public Sub J12_Parametros_GuardarAplicaLasConexiones()
+    Public Sub Parametros_GuardarAplicaLasConexiones()
         Using frm As New FrmParametros()
             frm.Show()
             frm.txtCnxLocalDataSource.Text = "127.0.0.1,1"
@@ -57,7 +57,7 @@ Public Class PantallasPruebas
     End Sub
 
     <Fact>
-    Public Sub J14_PantallasDeOtrasVersiones_SeConstruyenYSeMuestran()
+    Public Sub PantallasDeOtrasVersiones_SeConstruyenYSeMuestran()
         Using marcar As New FrmMarcarSinHuella(), clave As New FrmIngClaveAlternativa()
             marcar.Show()
             clave.Show()

@@ -16,7 +16,7 @@ Public Class RegistrosPruebas
     End Function
 
     <Fact>
-    Public Sub J5_ListarRegistros_PorFechaDeHoyPorNombreYTodosDelMasNuevo()
+    Public Sub ListarRegistros_PorFechaDeHoyPorNombreYTodosDelMasNuevo()
         Dim id = CrearUsuario("J5-1", "JULIETA")
         Registrar(id, DateTime.Now.AddDays(-1))
         Registrar(id, DateTime.Now)
@@ -51,7 +51,7 @@ Public Class RegistrosPruebas
     End Function
 
     <Fact>
-    Public Sub J13_Subida_LlevaLosRegistrosALaMaestraYLuegoSoloLosNuevos()
+    Public Sub Subida_LlevaLosRegistrosALaMaestraYLuegoSoloLosNuevos()
         Dim id = CrearUsuario("J13-1", "KEVIN", "913")
         Registrar(id, DateTime.Now.AddMinutes(-1))
         Assert.NotEqual(0, Subir())

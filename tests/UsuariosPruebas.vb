@@ -11,7 +11,7 @@ Public Class UsuariosPruebas
     End Function
 
     <Fact>
-    Public Sub J6_ListarUsuarios_FiltraPorNombreYListaTodosConVacio()
+    Public Sub ListarUsuarios_FiltraPorNombreYListaTodosConVacio()
         Dim id = CrearUsuario("J6-1", "ANASTASIA")
         Assert.Contains(ListarUsuarios("anastasia"), Function(f) CInt(f("id")) = id AndAlso CInt(f("huellasEnroladas")) = 0)
         Assert.DoesNotContain(ListarUsuarios("no-existe"), Function(f) CInt(f("id")) = id)
@@ -19,7 +19,7 @@ Public Class UsuariosPruebas
     End Sub
 
     <Fact>
-    Public Sub J7_CrearUsuario_GuardaLosDatosYElNumeroLegalRepetidoLoRechazaLaBase()
+    Public Sub CrearUsuario_GuardaLosDatosYElNumeroLegalRepetidoLoRechazaLaBase()
         Dim id = CrearUsuario("J7-1", "BRUNO", "4521")
         Dim fila = ListarUsuarios("J7-1").Single()
         Assert.Equal(id, CInt(fila("id")))
@@ -47,7 +47,7 @@ Public Class UsuariosPruebas
     End Sub
 
     <Fact>
-    Public Sub J8_ModificarUsuario_ElFormularioCargaElUsuarioYGuardaLosCambios()
+    Public Sub ModificarUsuario_ElFormularioCargaElUsuarioYGuardaLosCambios()
         Dim id = CrearUsuario("J8-1", "CARLA", "12")
         Using listar As New FrmUsuariosListar(), modificar As New FrmUsuariosModificar(listar, id.ToString())
             listar.Show()
@@ -65,7 +65,7 @@ Public Class UsuariosPruebas
     End Sub
 
     <Fact>
-    Public Sub J9_EliminarUsuario_LoQuitaDeLaLista()
+    Public Sub EliminarUsuario_LoQuitaDeLaLista()
         Dim id = CrearUsuario("J9-1", "DARIO")
         Dim mensaje = ""
         Assert.True(New ClsUsuariosEliminar(New Conexion(conexionLocal, "")).Eliminar(New UsuariosEliminarArgumentos With {.Id = id}, mensaje), mensaje)
@@ -73,7 +73,7 @@ Public Class UsuariosPruebas
     End Sub
 
     <Fact>
-    Public Sub J3_MarcarConClave_AutenticaYObtieneElId()
+    Public Sub MarcarConClave_AutenticaYObtieneElId()
         Dim id = CrearUsuario("J3-1", "ELENA")
         Dim conexion As New Conexion(conexionLocal, "")
         Assert.True(New ClsUsuariosAutenticar(conexion).Autenticar(New CredencialesBasicasModelo With {.Usuario = "J3-1", .Password = "clave"}))
