@@ -44,7 +44,7 @@ Public Class FrmUsuariosListar
         End If
         Try
             filtrarOcupado = True
-                Dim objConexion As New Conexion(MdlVariables.conexionLocal, "")
+            Dim objConexion As New Conexion(MdlVariables.conexionLocal, "")
             Dim objUsuariosListar As New ClsUsuariosListar(objConexion)
             Dim datos As New DataTable
             Dim argumentos As New UsuariosListar2Argumentos
